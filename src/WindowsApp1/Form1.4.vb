@@ -1232,7 +1232,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Try
             ' Clearing first makes each parse search only replies from this connection.
             TextBox5.Clear()
@@ -1241,12 +1241,14 @@ Partial Public Class Form1
             ' way the rest of the Try is skipped, so neither timer starts and flusso keeps its
             ' previous value.
             client = New TCPcontroller(TextBox1.Text, CInt(TextBox2.Text))
-            Timer1.Enabled = True
 
             ' The stream must exist before Timer2 starts, since Timer2_Tick reads from it on every
             ' tick.
             flusso = client.client.GetStream
             Timer2.Start()
+            ' Started after Timer2, so that on each shared tick Timer2 takes in the last reply
+            ' before Timer1 parses it.
+            Timer1.Enabled = True
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -1269,7 +1271,7 @@ Partial Public Class Form1
     ''' split across two ticks has a line break inserted inside it. That can split a key or the
     ''' prompt so IndexOf misses it.
     ''' </summary>
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         Try
 
             ' If client is Nothing, this line throws and the Catch shows the exception text on
@@ -1292,7 +1294,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Button10_Click(sender As Object, e As EventArgs)
+    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Try
 
             Dim Reply As System.Net.NetworkInformation.PingReply

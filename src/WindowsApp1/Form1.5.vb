@@ -255,6 +255,107 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Writes the fields to a file in the layout that Leer_p reads back: each line holds a label
+    ''' as wide as the column where Leer_p starts reading, then the value.
+    ''' </summary>
+    Sub Save(sender As Object, e As EventArgs)
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Dim lineas() As String = {
+            "[SetUp]",
+            "Tipo de Conexión:".PadRight(18) & ComboBox11.Text,
+            "Username:" & TextBox48.Text,
+            "Password:" & TextBox47.Text,
+            "Dial String:" & ComboBox18.Text,
+            "APN:" & TextBox46.Text,
+            "PIN:" & TextBox45.Text,
+            "Primary Detection Server IP:" & TextBox43.Text,
+            "Backup Detection Server IP:" & TextBox42.Text,
+            "Connection Type:" & ComboBox17.Text,
+            "Keep Online Detection:" & ComboBox16.Text,
+            "Detection Interval:" & TextBox44.Text,
+            "WAN IP address:" & TextBox41.Text,
+            "Subnet Mask:" & TextBox40.Text,
+            "Gateway:" & TextBox38.Text,
+            "Static DNS1:" & TextBox36.Text,
+            "Static DNS2:" & TextBox37.Text,
+            "Static DNS3:" & TextBox39.Text,
+            "Enable Dial Failure to Restart:" & Eleccion(RadioButton7, "Enable", RadioButton8, "Disable"),
+            "STP:" & Eleccion(CheckBox5, "Enable", CheckBox6, "Disable"),
+            "Assign WAN Port to Switch:" & If(CheckBox28.Checked, "Enable", "Disable"),
+            "Dual link option:".PadRight(18) & Eleccion(RadioButton9, "Enable", RadioButton10, "Disable"),
+            "Wan Nat:".PadRight(9) & Eleccion(RadioButton11, "Enable", RadioButton12, "Disable"),
+            "[Bkup WAN Connection Type]",
+            "Tipo de Conexión:".PadRight(18) & ComboBox12.Text,
+            "Username:" & TextBox27.Text,
+            "Password:" & TextBox28.Text,
+            "Dial String:" & ComboBox13.Text,
+            "APN:" & TextBox30.Text,
+            "PIN:" & TextBox32.Text,
+            "Connection Type:" & ComboBox14.Text,
+            "Keep Online Detection:" & ComboBox15.Text,
+            "WAN IP address:" & TextBox51.Text,
+            "Subnet Mask:" & TextBox50.Text,
+            "Gateway:" & TextBox49.Text,
+            "Static DNS1:" & TextBox34.Text,
+            "Static DNS2:" & TextBox35.Text,
+            "Static DNS3:" & TextBox52.Text,
+            "Enable Dial Failure to Restart:" & Eleccion(RadioButton13, "Enable", RadioButton14, "Disable"),
+            "STP:" & Eleccion(CheckBox31, "Enable", CheckBox32, "Disable"),
+            "[Network SetUp]",
+            "Local IP Address:" & TextBox8.Text,
+            "Subnet Mask:" & TextBox9.Text,
+            "Gateway:" & TextBox10.Text,
+            "Local DNS:" & TextBox11.Text,
+            "[Wireless Basic]",
+            "Wireless Mode:" & Eleccion(CheckBox8, "AP", CheckBox7, "Client", CheckBox4, "Repeater", CheckBox9, "Repeater Bridge"),
+            "Wireless Network Mode:" & Eleccion(CheckBox13, "Disable", CheckBox12, "Mixed", CheckBox11, "BG Mixed", CheckBox10, "B-Only", CheckBox25, "G-Only", CheckBox26, "NG-Mixed", CheckBox27, "N-Only"),
+            "Network Name:" & TextBox6.Text,
+            "Wireless Channel:" & ComboBox1.Text,
+            "Channel Width:" & ComboBox2.Text,
+            "SSID Broadcast:" & Eleccion(CheckBox17, "Enable", CheckBox16, "Disable"),
+            "Extension Channel:" & Eleccion(CheckBox15, "Upper", CheckBox14, "Lower"),
+            "[Wireless Security]",
+            "Security mode:" & ComboBox3.Text,
+            "WPA Algorithms:" & Eleccion(CheckBox18, "TKIP", CheckBox19, "AES", CheckBox20, "TKIP+AES"),
+            "Key Renewal Interval:" & TextBox7.Text,
+            "WPA Shared KEY:" & TextBox3.Text,
+            "Radius Auth Server Address:" & TextBox17.Text,
+            "Radius Auth Server Port:" & TextBox18.Text,
+            "Radius Auth Shared Secret:" & TextBox19.Text,
+            "KEY1:" & TextBox20.Text,
+            "KEY2:" & TextBox21.Text,
+            "KEY3:" & TextBox22.Text,
+            "KEY4:" & TextBox23.Text,
+            "Authentication Type:" & Eleccion(RadioButton1, "Open", RadioButton2, "Shared Key"),
+            "Default Transmit Key:" & Eleccion(RadioButton4, "1", RadioButton3, "2", RadioButton5, "3", RadioButton6, "4"),
+            "Encryption:" & ComboBox10.Text,
+            "[Serial APP]",
+            "Serial Applications:" & Eleccion(CheckBox21, "Enable", CheckBox22, "Disable"),
+            "Baudrate:" & ComboBox4.Text,
+            "Databit:" & ComboBox5.Text,
+            "Stopbit:" & ComboBox6.Text,
+            "Parity:" & ComboBox7.Text,
+            "Flow Control:" & ComboBox8.Text,
+            "Listen Port:" & TextBox24.Text,
+            "[Keep Alive]",
+            "Schedule Reboot:" & Eleccion(CheckBox33, "Enable", CheckBox24, "Disable"),
+            "Interval (in seconds):" & TextBox13.Text
+        }
+        File.WriteAllLines(SaveFileDialog1.FileName, lineas)
+    End Sub
+
+    ''' <summary>
+    ''' Takes pairs of a check box or radio button and a word, and gives the word of the first one
+    ''' that is checked, or "" when none is.
+    ''' </summary>
+    Function Eleccion(ParamArray opciones() As Object) As String
+        For i As Integer = 0 To opciones.Length - 1 Step 2
+            If opciones(i).Checked Then Return opciones(i + 1)
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
     ''' When checked, TextBox4 shows its text in plain form; when unchecked, each character is
     ''' masked with '*'. This runs on every change of the box, including changes made in code.
     ''' </summary>

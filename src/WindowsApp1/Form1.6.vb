@@ -13,7 +13,7 @@ Partial Public Class Form1
     ''' after the send, so the reply must have arrived by then. After step 138 the timer stops and
     ''' the counter returns to 0.
     ''' </summary>
-    Private Sub Timer16_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer16_Tick(sender As Object, e As EventArgs) Handles Timer16.Tick
         ' ret holds the raw slice between the key and the prompt, and retaux holds it trimmed for
         ' comparison.
         Dim nvramwan_proto, ret, retaux As String

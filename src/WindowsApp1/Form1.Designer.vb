@@ -3388,5 +3388,159 @@ Partial Class Form1
         ResumeLayout(False)
     End Sub
 
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents TabPage5 As TabPage
+    Friend WithEvents CheckBox3 As CheckBox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents GroupBox9 As GroupBox
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Button14 As Button
+    Friend WithEvents Button11 As Button
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Button8 As Button
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents Button16 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents GroupBox6 As GroupBox
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents Button7 As Button
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents Button15 As Button
+    Friend WithEvents GroupBox12 As GroupBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Button6 As Button
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents ProgressBar1 As ProgressBar
+    Friend WithEvents Button26 As Button
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Button23 As Button
+    Friend WithEvents Button22 As Button
+    Friend WithEvents Button21 As Button
+    Friend WithEvents Button20 As Button
+    Friend WithEvents Button19 As Button
+    Friend WithEvents Button10 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TabControl2 As TabControl
+    Friend WithEvents TabPage7 As TabPage
+    Friend WithEvents ProgressBar2 As ProgressBar
+    Friend WithEvents GroupBox13 As GroupBox
+    Friend WithEvents GroupBox11 As GroupBox
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents Button5 As Button
+    Friend WithEvents CheckBox23 As CheckBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents Button17 As Button
+    Friend WithEvents Label73 As Label
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label62 As Label
+    Friend WithEvents Label70 As Label
+    Friend WithEvents Label63 As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label69 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label68 As Label
+    Friend WithEvents Label67 As Label
+    Friend WithEvents TabPage8 As TabPage
+    Friend WithEvents GroupBox14 As GroupBox
+    Friend WithEvents GroupBox17 As GroupBox
+    Friend WithEvents GroupBox15 As GroupBox
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label58 As Label
+    Friend WithEvents Label59 As Label
+    Friend WithEvents Label60 As Label
+    Friend WithEvents Label61 As Label
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents TabPage9 As TabPage
+    Friend WithEvents GroupBox19 As GroupBox
+    Friend WithEvents GroupBox20 As GroupBox
+    Friend WithEvents GroupBox18 As GroupBox
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label54 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents Label52 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents GroupBox16 As GroupBox
+    Friend WithEvents CheckBox29 As CheckBox
+    Friend WithEvents CheckBox30 As CheckBox
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label48 As Label
+    Friend WithEvents TabPage6 As TabPage
+    Friend WithEvents Button18 As Button
+    Friend WithEvents GroupBox8 As GroupBox
+    Friend WithEvents Label34 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Button13 As Button
+    Friend WithEvents TabPage10 As TabPage
+    Friend WithEvents Button27 As Button
+    Friend WithEvents Button24 As Button
+    Friend WithEvents Button25 As Button
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents SaveFileDialog1 As SaveFileDialog
+    Friend WithEvents Timer17 As Timer
 End Class
 End Namespace

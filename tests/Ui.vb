@@ -1,0 +1,106 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs every form of the test run on one thread and pumps its messages. It closes each message
+''' box that the program shows, keeping its text, and accepts each file dialog with the file name
+''' that the test gave the dialog.
+''' </summary>
+Public Module Ui
+    Private host As Control
+    Private ReadOnly shown As New List(Of String)
+    Private dialogTicks As Integer
+
+    Private Sub Start()
+        Dim ready As New ManualResetEvent(False)
+        Dim ui As New Thread(
+            Sub()
+                host = New Control()
+                host.CreateControl()
+                Dim handle = host.Handle
+                Dim watcher As New System.Windows.Forms.Timer With {.Interval = 20, .Enabled = True}
+                AddHandler watcher.Tick, AddressOf CloseMessageBoxes
+                ready.Set()
+                Application.Run()
+            End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        ready.WaitOne()
+    End Sub
+
+    ''' <summary>Runs the action on the forms' thread and waits for it.</summary>
+    Public Sub Run(action As Action)
+        SyncLock shown
+            If host Is Nothing Then Start()
+        End SyncLock
+        Dim failure As Exception = Nothing
+        host.Invoke(New MethodInvoker(
+            Sub()
+                shown.Clear()
+                Try
+                    action()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub))
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>The texts of the message boxes shown since the action began.</summary>
+    Public ReadOnly Property Messages As List(Of String)
+        Get
+            Return shown
+        End Get
+    End Property
+
+    ''' <summary>Pumps messages until the condition holds, or fails after the given seconds.</summary>
+    Public Sub PumpUntil(condition As Func(Of Boolean), Optional seconds As Integer = 30)
+        Dim limit = DateTime.Now.AddSeconds(seconds)
+        Do Until condition()
+            If DateTime.Now > limit Then Throw New TimeoutException("condition not met; messages: " & String.Join(" | ", shown))
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+    End Sub
+
+    ''' <summary>Pumps messages for the given milliseconds.</summary>
+    Public Sub Pump(milliseconds As Integer)
+        Dim limit = DateTime.Now.AddMilliseconds(milliseconds)
+        Do While DateTime.Now < limit
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+    End Sub
+
+    ''' <summary>Pumps until a message box with this text has been shown and closed.</summary>
+    Public Sub WaitForMessage(text As String, Optional seconds As Integer = 30)
+        PumpUntil(Function() shown.Contains(text), seconds)
+    End Sub
+
+    ''' <summary>Clicks the button as a user does, with its tab page brought to the front first.</summary>
+    Public Sub Click(button As Button)
+        Dim parent As Control = button
+        Do While parent IsNot Nothing
+            If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = parent
+            parent = parent.Parent
+        Loop
+        button.PerformClick()
+    End Sub
+
+    Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                shown.Add(CStr(text.GetValue(f)))
+                f.Close()
+            ElseIf f.GetType().Name = "DialogForm" Then
+                ' The file dialog fills its list after it opens; it is accepted once that is done.
+                dialogTicks += 1
+                If dialogTicks = 25 Then
+                    dialogTicks = 0
+                    f.AcceptButton.PerformClick()
+                End If
+            End If
+        Next
+    End Sub
+End Module
