@@ -356,6 +356,29 @@ Partial Public Class Form1
     End Function
 
     ''' <summary>
+    ''' The value that stands at the combo's selected index, or "" when nothing is selected.
+    ''' </summary>
+    Function Indice(combo As ComboBox, ParamArray valores() As String) As String
+        If combo.SelectedIndex < 0 Then Return ""
+        Return valores(combo.SelectedIndex)
+    End Function
+
+    ''' <summary>
+    ''' The value as one argument for the router's shell: quoted when it holds a space.
+    ''' </summary>
+    Function Valor(texto As String) As String
+        If texto.Contains(" ") Then Return """" & texto & """"
+        Return texto
+    End Function
+
+    ''' <summary>
+    ''' A whole "nvram set KEY=VALUE" line, for the sequences that send a field as it is.
+    ''' </summary>
+    Function NvramSet(clave As String, texto As String) As String
+        Return "nvram set " & clave & "=" & Valor(texto)
+    End Function
+
+    ''' <summary>
     ''' When checked, TextBox4 shows its text in plain form; when unchecked, each character is
     ''' masked with '*'. This runs on every change of the box, including changes made in code.
     ''' </summary>
