@@ -281,6 +281,9 @@ Public Class Form1
     ''' </summary>
     Private Sub txtcodigo_TextChanged(sender As Object, e As EventArgs) Handles txtcodigo.TextChanged
         existe_codigo()
+        ' The level of a registered code: reducido first, so that Ajustada wins over it.
+        reducido()
+        ajustado()
         ' Runs after existe_codigo, so for an empty code this message replaces whatever that call
         ' wrote, while txtnivel keeps the value it set.
         If txtcodigo.Text = "" Then
