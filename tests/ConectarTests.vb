@@ -3,18 +3,6 @@
 ''' </summary>
 Public Class ConectarTests
 
-    Private Shared Sub WithForm(test As Action(Of WindowsApp1.Form1))
-        Ui.Run(Sub()
-                   Dim form As New WindowsApp1.Form1()
-                   form.Show()
-                   Try
-                       test(form)
-                   Finally
-                       form.Close()
-                   End Try
-               End Sub)
-    End Sub
-
     <Fact>
     Public Sub GuardarThenAbrirGivesBackTheFields()
         Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
@@ -71,7 +59,7 @@ Public Class ConectarTests
 
     <Fact>
     Public Sub PasswordBoxesShowAndHide()
-        WithForm(Sub(form)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
                      For Each pair In {Tuple.Create(form.CheckBox34, form.TextBox4), Tuple.Create(form.CheckBox35, form.TextBox14), Tuple.Create(form.CheckBox36, form.TextBox15)}
                          pair.Item1.Checked = True
                          Assert.Equal(ControlChars.NullChar, pair.Item2.PasswordChar)
@@ -83,7 +71,7 @@ Public Class ConectarTests
 
     <Fact>
     Public Sub PingOfThisMachineShowsSuccess()
-        WithForm(Sub(form)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
                      form.TextBox1.Text = "127.0.0.1"
                      Ui.Click(form.Button10)
                      Ui.WaitForMessage("Success")
@@ -92,7 +80,7 @@ Public Class ConectarTests
 
     <Fact>
     Public Sub TimeOutSetsTheIntervalOfTheFullRead()
-        WithForm(Sub(form)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
                      form.Timer17.Interval = 50
                      form.TextBox12.Text = "3"
                      Ui.PumpUntil(Function() form.Timer16.Interval = 3000)
@@ -104,7 +92,7 @@ Public Class ConectarTests
 
     <Fact>
     Public Sub RebootWithoutConnectionAsksToConnect()
-        WithForm(Sub(form)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
                      Ui.Click(form.Button19)
                      Ui.WaitForMessage("CONECTAR PARA PODER HACER EL REBOOT")
                  End Sub)
@@ -112,7 +100,7 @@ Public Class ConectarTests
 
     <Fact>
     Public Sub SignButtonOpensTheHelp()
-        WithForm(Sub(form)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
                      Ui.Click(form.Button23)
                      Dim help = Application.OpenForms.OfType(Of WindowsApp1.Form2)().Single()
                      Assert.Equal("Ayuda", help.Text)
@@ -122,13 +110,13 @@ Public Class ConectarTests
 
     <Fact>
     Public Sub ConectarWithABadPortShowsTheErrorAndSavesTheIp()
-        WithForm(Sub(form)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
                      form.TextBox1.Text = "localhost"
                      form.TextBox2.Text = "veintitres"
                      Ui.Click(form.Button1)
                      Assert.Contains("veintitres", Ui.Messages.Single())
                      Assert.False(form.Timer1.Enabled)
                  End Sub)
-        WithForm(Sub(form) Assert.Equal("localhost", form.TextBox1.Text))
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form) Assert.Equal("localhost", form.TextBox1.Text))
     End Sub
 End Class

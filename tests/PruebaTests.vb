@@ -4,26 +4,13 @@
 ''' </summary>
 Public Class PruebaTests
 
-    ''' <summary>Opens Form1 on the database, runs the test on it and closes it.</summary>
-    Private Shared Sub WithForm(test As Action(Of Prueba.Form1))
-        Ui.Run(Sub()
-                   Dim form As New Prueba.Form1()
-                   form.Show()
-                   Try
-                       test(form)
-                   Finally
-                       form.Close()
-                   End Try
-               End Sub)
-    End Sub
-
     <Fact>
     Public Sub OnStartTheNumberIsTheLastIdPlusOne()
         Using database As New AqlDatabase()
-            WithForm(Sub(form) Assert.Equal("1", form.txtnumero.Text))
+            Ui.WithForm(Of Prueba.Form1)(Sub(form) Assert.Equal("1", form.txtnumero.Text))
             database.Add(3, "A1", "Normal", "Aceptado")
             database.Add(7, "A1", "Normal", "Aceptado")
-            WithForm(Sub(form) Assert.Equal("8", form.txtnumero.Text))
+            Ui.WithForm(Of Prueba.Form1)(Sub(form) Assert.Equal("8", form.txtnumero.Text))
         End Using
     End Sub
 
@@ -31,7 +18,7 @@ Public Class PruebaTests
     Public Sub ACodeTellsWhetherItIsRegistered()
         Using database As New AqlDatabase()
             database.Add(1, "VIEJO", "Ajustada", "Aceptado")
-            WithForm(Sub(form)
+            Ui.WithForm(Of Prueba.Form1)(Sub(form)
                          form.txtcodigo.Text = "NUEVO"
                          Assert.Equal("Codigo no registrado, AQL Normal...", form.txtInfoSys.Text)
                          Assert.Equal("Normal", form.txtnivel.Text)
@@ -46,7 +33,7 @@ Public Class PruebaTests
     <Fact>
     Public Sub AceptadoAndRechazadoSetTheStatus()
         Using database As New AqlDatabase()
-            WithForm(Sub(form)
+            Ui.WithForm(Of Prueba.Form1)(Sub(form)
                          Ui.Click(form.txtaceptado)
                          Assert.Equal("Aceptado", form.txtstatus.Text)
                          Ui.Click(form.txtrechazado)
@@ -59,7 +46,7 @@ Public Class PruebaTests
     Public Sub GuardarStoresTheRecordAndShowsTheNextNumber()
         Using database As New AqlDatabase()
             database.Add(1, "VIEJO", "Normal", "Aceptado")
-            WithForm(Sub(form)
+            Ui.WithForm(Of Prueba.Form1)(Sub(form)
                          form.txtcodigo.Text = "NUEVO"
                          form.txtlote.Text = "L-77"
                          form.txtdocumentacion.Text = "DOC9"
@@ -91,7 +78,7 @@ Public Class PruebaTests
                 id += 1
                 database.Add(id, "CINCO", "Ajustada", "Rechazado")
             Next
-            WithForm(Sub(form)
+            Ui.WithForm(Of Prueba.Form1)(Sub(form)
                          form.txtcodigo.Text = "DOS"
                          Assert.Equal("Ajustada", form.txtnivel.Text)
                          form.txtcodigo.Text = "DIEZ"
@@ -106,7 +93,7 @@ Public Class PruebaTests
     <Fact>
     Public Sub GuardarShowsTheErrorWhenTheNumberHasBeenTaken()
         Using database As New AqlDatabase()
-            WithForm(Sub(form)
+            Ui.WithForm(Of Prueba.Form1)(Sub(form)
                          database.Add(1, "OTRO", "Normal", "Aceptado")
                          form.txtcodigo.Text = "NUEVO"
                          Ui.Click(form.txtaceptado)

@@ -46,6 +46,19 @@ Public Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>Opens a new form of this kind, runs the test on it and closes it.</summary>
+    Public Sub WithForm(Of T As {Form, New})(test As Action(Of T))
+        Run(Sub()
+                Dim form As New T()
+                form.Show()
+                Try
+                    test(form)
+                Finally
+                    form.Close()
+                End Try
+            End Sub)
+    End Sub
+
     ''' <summary>The texts of the message boxes shown since the action began.</summary>
     Public ReadOnly Property Messages As List(Of String)
         Get
