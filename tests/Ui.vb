@@ -18,7 +18,7 @@ Public Module Ui
                 host.CreateControl()
                 Dim handle = host.Handle
                 Dim watcher As New System.Windows.Forms.Timer With {.Interval = 20, .Enabled = True}
-                AddHandler watcher.Tick, AddressOf CloseMessageBoxes
+                AddHandler watcher.Tick, AddressOf AnswerDialogs
                 ready.Set()
                 Application.Run()
             End Sub)
@@ -76,15 +76,6 @@ Public Module Ui
         Loop
     End Sub
 
-    ''' <summary>Pumps messages for the given milliseconds.</summary>
-    Public Sub Pump(milliseconds As Integer)
-        Dim limit = DateTime.Now.AddMilliseconds(milliseconds)
-        Do While DateTime.Now < limit
-            Application.DoEvents()
-            Thread.Sleep(5)
-        Loop
-    End Sub
-
     ''' <summary>Pumps until a message box with this text has been shown and closed.</summary>
     Public Sub WaitForMessage(text As String, Optional seconds As Integer = 30)
         PumpUntil(Function() shown.Contains(text), seconds)
@@ -105,7 +96,7 @@ Public Module Ui
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
     End Sub
 
-    Private Sub CloseMessageBoxes(sender As Object, e As EventArgs)
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
