@@ -84,6 +84,8 @@ Public Class ConectarTests
                      form.Timer17.Interval = 50
                      form.TextBox12.Text = "3"
                      Ui.PumpUntil(Function() form.Timer16.Interval = 3000)
+                     ' Slower, so that each message box is closed before the next tick.
+                     form.Timer17.Interval = 300
                      form.TextBox12.Text = "0"
                      Ui.WaitForMessage("El valor debe ser mayor a 0")
                      form.Timer17.Enabled = False

@@ -12,20 +12,27 @@ Public Module Ui
 
     Private Sub Start()
         Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         Dim ui As New Thread(
             Sub()
-                host = New Control()
-                host.CreateControl()
-                Dim handle = host.Handle
-                Dim watcher As New System.Windows.Forms.Timer With {.Interval = 20, .Enabled = True}
-                AddHandler watcher.Tick, AddressOf AnswerDialogs
+                Try
+                    host = New Control()
+                    host.CreateControl()
+                    Dim handle = host.Handle
+                    Dim watcher As New System.Windows.Forms.Timer With {.Interval = 20, .Enabled = True}
+                    AddHandler watcher.Tick, AddressOf AnswerDialogs
+                Catch ex As Exception
+                    failure = ex
+                    host = Nothing
+                End Try
                 ready.Set()
-                Application.Run()
+                If failure Is Nothing Then Application.Run()
             End Sub)
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
         ui.Start()
         ready.WaitOne()
+        If failure IsNot Nothing Then Throw New Exception("the forms' thread did not start: " & failure.Message, failure)
     End Sub
 
     ''' <summary>Runs the action on the forms' thread and waits for it.</summary>
