@@ -122,14 +122,11 @@ Public Class CargarTests
 
     <Fact>
     Public Sub CargarWithoutConnectionAsksToConnect()
-        Ui.Run(Sub()
-                   Dim form As New WindowsApp1.Form1()
-                   form.Show()
-                   form.Timer12.Interval = 10
-                   Ui.Click(form.Button3)
-                   Ui.WaitForMessage("CONECTAR PARA PODER CARGAR")
-                   Assert.False(form.Timer12.Enabled)
-                   form.Close()
-               End Sub)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
+                                              form.Timer12.Interval = 10
+                                              Ui.Click(form.Button3)
+                                              Ui.WaitForMessage("CONECTAR PARA PODER CARGAR")
+                                              Assert.False(form.Timer12.Enabled)
+                                          End Sub)
     End Sub
 End Class

@@ -51,16 +51,13 @@ Public Class RouterTests
         Using router As New RouterStandIn()
             port = router.Port
         End Using
-        Ui.Run(Sub()
-                   Dim form As New WindowsApp1.Form1()
-                   form.Show()
-                   form.TextBox1.Text = "127.0.0.1"
-                   form.TextBox2.Text = port.ToString()
-                   Ui.Click(form.Button1)
-                   Assert.Contains("refused", Ui.Messages.Single())
-                   Assert.False(form.Timer1.Enabled)
-                   form.Close()
-               End Sub)
+        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
+                                              form.TextBox1.Text = "127.0.0.1"
+                                              form.TextBox2.Text = port.ToString()
+                                              Ui.Click(form.Button1)
+                                              Assert.Contains("refused", Ui.Messages.Single())
+                                              Assert.False(form.Timer1.Enabled)
+                                          End Sub)
     End Sub
 
     <Fact>
