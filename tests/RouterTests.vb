@@ -46,6 +46,23 @@ Public Class RouterTests
     End Sub
 
     <Fact>
+    Public Sub ConectarAgainWhileTheFirstConnectionStaysOpen()
+        Using router As New RouterStandIn("wan_domain=secreto")
+            Ui.Run(Sub()
+                       Dim form = router.Connect("otra")
+                       ' Held here, so that the first connection stays open whenever the collector runs.
+                       Dim first = GetType(WindowsApp1.Form1).GetField("client", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+                       form.TextBox4.Text = "secreto"
+                       Ui.Click(form.Button1)
+                       Ui.PumpUntil(Function() Not form.Timer1.Enabled)
+                       Assert.Equal({"Contraseña incorrecta", "CONECTADO"}, Ui.Messages)
+                       GC.KeepAlive(first)
+                       form.Close()
+                   End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ConectarWithNothingListeningShowsTheError()
         Dim port As Integer
         Using router As New RouterStandIn()

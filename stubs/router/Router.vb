@@ -1,11 +1,13 @@
 ' Stand-in for the router: a small console on 127.0.0.1 that logs a user in and answers the
-' nvram commands that WindowsApp1 sends. It is not the device's firmware.
+' nvram commands that WindowsApp1 sends, to several connections at once, each on its own thread
+' and all on one nvram. It is not the device's firmware.
 ' Usage: Router PORT NVRAM_FILE PASSWORD
 Module Router
     Const Prompt As String = "admin@router:/# "
 
     Dim nvramFile As String
     Dim nvram As Dictionary(Of String, String)
+    ReadOnly nvramLock As New Object
 
     Sub Main(args() As String)
         nvramFile = args(1)
@@ -14,12 +16,18 @@ Module Router
         Console.WriteLine("router listening on 127.0.0.1:" & args(0))
         LoadNvram()
         Do
-            Using client As TcpClient = listener.AcceptTcpClient()
-                Try
-                    Serve(client.GetStream(), args(2))
-                Catch ex As IOException
-                End Try
-            End Using
+            Dim client As TcpClient = listener.AcceptTcpClient()
+            Dim session As New Threading.Thread(
+                Sub()
+                    Using client
+                        Try
+                            Serve(client.GetStream(), args(2))
+                        Catch ex As IOException
+                        End Try
+                    End Using
+                End Sub)
+            session.IsBackground = True
+            session.Start()
         Loop
     End Sub
 
@@ -48,11 +56,12 @@ Module Router
         Do
             Dim line As String = reader.ReadLine()
             If line Is Nothing Then Return
-            Dim output As String = Run(line.Trim())
-            If output Is Nothing Then
-                LoadNvram()
-                Return
-            End If
+            Dim output As String
+            SyncLock nvramLock
+                output = Run(line.Trim())
+                If output Is Nothing Then LoadNvram()
+            End SyncLock
+            If output Is Nothing Then Return
             Write(stream, line & vbCrLf & output & Prompt)
         Loop
     End Sub
