@@ -135,6 +135,7 @@ Public Class RouterTests
                       Assert.True(form.RadioButton2.Checked)
                       Assert.True(form.RadioButton5.Checked)
                       Assert.Equal(1, form.ComboBox10.SelectedIndex)
+                      Ui.Seen({form.GroupBox7, form.TextBox3}, {form.TextBox17, form.GroupBox9})
                   End Sub)
     End Sub
 

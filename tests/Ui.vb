@@ -90,12 +90,32 @@ Public Module Ui
 
     ''' <summary>Clicks the button as a user does, with its tab page brought to the front first.</summary>
     Public Sub Click(button As Button)
-        Dim parent As Control = button
+        Front(button)
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>Brings the tab pages that hold the control to the front.</summary>
+    Public Sub Front(control As Control)
+        Dim parent As Control = control
         Do While parent IsNot Nothing
             If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = parent
             parent = parent.Parent
         Loop
-        button.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Asserts that a user sees each of the shown controls and none of the hidden ones, each with
+    ''' its tab page brought to the front.
+    ''' </summary>
+    Public Sub Seen(shown() As Control, Optional hidden() As Control = Nothing)
+        For Each control In shown
+            Front(control)
+            Assert.True(control.Visible, control.Name & " is hidden")
+        Next
+        For Each control In If(hidden, {})
+            Front(control)
+            Assert.False(control.Visible, control.Name & " is shown")
+        Next
     End Sub
 
     ''' <summary>Clicks a control that is not a button, such as a label.</summary>

@@ -426,5 +426,108 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' The same show or hide toggles for the masked boxes of the SetUp, Bkup WAN and Wireless
+    ''' Security pages.
+    ''' </summary>
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+        TextBox47.PasswordChar = If(CheckBox1.Checked, "", "*")
+    End Sub
+
+    Private Sub CheckBox23_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox23.CheckedChanged
+        TextBox45.PasswordChar = If(CheckBox23.Checked, "", "*")
+    End Sub
+
+    Private Sub CheckBox30_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox30.CheckedChanged
+        TextBox28.PasswordChar = If(CheckBox30.Checked, "", "*")
+    End Sub
+
+    Private Sub CheckBox29_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox29.CheckedChanged
+        TextBox32.PasswordChar = If(CheckBox29.Checked, "", "*")
+    End Sub
+
+    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
+        TextBox3.PasswordChar = If(CheckBox3.Checked, "", "*")
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
+        TextBox19.PasswordChar = If(CheckBox2.Checked, "", "*")
+    End Sub
+
+    ''' <summary>
+    ''' Shows or hides each of the controls, for the choice handlers below. Each runs when the
+    ''' user picks and when LEER or Abrir sets the choice.
+    ''' </summary>
+    Sub Mostrar(visible As Boolean, ParamArray controles() As Control)
+        For Each control As Control In controles
+            control.Visible = visible
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The Serial App settings are shown while Serial Applications is enabled.
+    ''' </summary>
+    Private Sub CheckBox21_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox21.CheckedChanged
+        Mostrar(CheckBox21.Checked, GroupBox8)
+    End Sub
+
+    ''' <summary>
+    ''' The fields of the security mode: WPA algorithms and key renewal for the WPA modes, with the
+    ''' shared key for the Personal ones and the Radius server for the Enterprise ones; the
+    ''' authentication type, transmit key, encryption and keys for WEP; none for Disable.
+    ''' </summary>
+    Private Sub ComboBox3_TextChanged(sender As Object, e As EventArgs) Handles ComboBox3.TextChanged
+        Dim personal As Boolean = ComboBox3.Text.Contains("Personal")
+        Dim enterprise As Boolean = ComboBox3.Text.Contains("Enterprise")
+        Mostrar(personal Or enterprise, GroupBox7, Label13, TextBox7)
+        Mostrar(personal, Label12, TextBox3, CheckBox3)
+        Mostrar(enterprise, Label26, Label27, Label28, TextBox17, TextBox18, TextBox19, CheckBox2)
+        Mostrar(ComboBox3.Text = "WEP", GroupBox9, GroupBox10, Label29, ComboBox10, Label30, Label31, Label32, Label33,
+                TextBox20, TextBox21, TextBox22, TextBox23)
+    End Sub
+
+    ''' <summary>
+    ''' The fields of the connection type on the SetUp and SetUp2 pages: STP, WAN Port and Dial
+    ''' Failure for every type but Disabled, the WAN address for Static IP, user and password for
+    ''' PPPoE, and those with the dial, APN, PIN and detection settings for the mobile types.
+    ''' </summary>
+    Private Sub ComboBox11_TextChanged(sender As Object, e As EventArgs) Handles ComboBox11.TextChanged
+        Dim tipo As String = ComboBox11.Text
+        Dim movil As Boolean = {"DHCP-4G/5G", "3G Link1", "3G Link2", "DCHP-bkup4G/5G"}.Contains(tipo)
+        Mostrar(ComboBox11.Items.IndexOf(tipo) > 0, GroupBox2, GroupBox14, GroupBox17)
+        Mostrar(tipo = "Static IP", GroupBox15)
+        Mostrar(tipo = "PPPoE" Or movil, Label73, TextBox48, Label72, TextBox47, CheckBox1)
+        Mostrar(movil, Label71, ComboBox18, Label70, TextBox46, Label69, TextBox45, CheckBox23, Label68, ComboBox17,
+                Label67, ComboBox16, Label66, Label63, TextBox43, Label62, TextBox42, Label65, TextBox44, Label64)
+    End Sub
+
+    ''' <summary>
+    ''' The backup connection's settings are shown while Dual link option is enabled.
+    ''' </summary>
+    Private Sub RadioButton9_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton9.CheckedChanged
+        Mostrar(RadioButton9.Checked, GroupBox16, GroupBox20, GroupBox19)
+        ComboBox12_TextChanged(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The fields of the backup connection type, as ComboBox11 shows its own, while Dual link
+    ''' option is enabled.
+    ''' </summary>
+    Private Sub ComboBox12_TextChanged(sender As Object, e As EventArgs) Handles ComboBox12.TextChanged
+        Dim tipo As String = If(RadioButton9.Checked, ComboBox12.Text, "")
+        Dim movil As Boolean = {"DHCP-bkup4G/5G", "3G Link1", "3G Link2"}.Contains(tipo)
+        Mostrar(tipo = "Static IP", GroupBox18)
+        Mostrar(tipo = "PPPoE" Or movil, Label37, TextBox27, Label38, TextBox28, CheckBox30)
+        Mostrar(movil, Label40, ComboBox13, Label42, TextBox30, Label45, TextBox32, CheckBox29, Label47, ComboBox14,
+                Label48, ComboBox15, Label39)
+    End Sub
+
+    ''' <summary>
+    ''' Extension Channel can be set only with a 40MHz Channel Width.
+    ''' </summary>
+    Private Sub ComboBox2_TextChanged(sender As Object, e As EventArgs) Handles ComboBox2.TextChanged
+        GroupBox6.Enabled = ComboBox2.Text = "40MHz"
+    End Sub
+
 End Class
 End Namespace

@@ -31,7 +31,7 @@ Partial Class Form2
         TextBox1.ReadOnly = True
         TextBox1.Size = New Size(360, 186)
         TextBox1.TabIndex = 0
-        TextBox1.Text = "1. Escriba la IP, el Puerto y la Contraseña del router, y pulse CONECTAR." & vbCrLf &
+        TextBox1.Text = "1. Escriba la IP y la Contraseña del router, y pulse CONECTAR." & vbCrLf &
             "2. En cada pestaña, LEER trae los valores del router y CARGAR los envía." & vbCrLf &
             "3. LEER en Conectar trae todas las pestañas; TimeOut fija los segundos entre pasos." & vbCrLf &
             "4. Guardar escribe los campos en un archivo y Abrir los vuelve a cargar." & vbCrLf &
