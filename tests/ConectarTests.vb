@@ -60,7 +60,8 @@ Public Class ConectarTests
     <Fact>
     Public Sub PasswordBoxesShowAndHide()
         Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
-                     For Each pair In {Tuple.Create(form.CheckBox34, form.TextBox4), Tuple.Create(form.CheckBox35, form.TextBox14), Tuple.Create(form.CheckBox36, form.TextBox15)}
+                     For Each pair In {Tuple.Create(form.CheckBox34, form.TextBox4), Tuple.Create(form.CheckBox35, form.TextBox14), Tuple.Create(form.CheckBox36, form.TextBox15),
+                                     Tuple.Create(form.CheckBox1, form.TextBox47)}
                          pair.Item1.Checked = True
                          Assert.Equal(ControlChars.NullChar, pair.Item2.PasswordChar)
                          pair.Item1.Checked = False

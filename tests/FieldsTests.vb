@@ -78,14 +78,4 @@ Public Class FieldsTests
                      Assert.False(form.GroupBox6.Enabled)
                  End Sub)
     End Sub
-
-    <Fact>
-    Public Sub PppoePasswordShowsAndHides()
-        Ui.WithForm(Of WindowsApp1.Form1)(Sub(form)
-                     form.CheckBox1.Checked = True
-                     Assert.Equal(ControlChars.NullChar, form.TextBox47.PasswordChar)
-                     form.CheckBox1.Checked = False
-                     Assert.Equal("*"c, form.TextBox47.PasswordChar)
-                 End Sub)
-    End Sub
 End Class

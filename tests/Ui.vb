@@ -95,7 +95,7 @@ Public Module Ui
     End Sub
 
     ''' <summary>Brings the tab pages that hold the control to the front.</summary>
-    Public Sub Front(control As Control)
+    Private Sub Front(control As Control)
         Dim parent As Control = control
         Do While parent IsNot Nothing
             If TypeOf parent Is TabPage Then CType(parent.Parent, TabControl).SelectedTab = parent
