@@ -49,10 +49,12 @@ Public Class CargarTests
     <Fact>
     Public Sub CargarNetworkSetUp()
         Dim nvram = Upload(Sub(form)
+                               form.TextBox8.Text = "192.168.5.1"
                                form.TextBox9.Text = "255.255.0.0"
                                form.TextBox10.Text = "192.168.5.254"
                                form.TextBox11.Text = "9.9.9.9"
                            End Sub, Function(form) form.Button4)
+        Assert.Equal("192.168.5.1", nvram("lan_ipaddr"))
         Assert.Equal("255.255.0.0", nvram("lan_netmask"))
         Assert.Equal("192.168.5.254", nvram("lan_gateway"))
         Assert.Equal("9.9.9.9", nvram("sv_localdns"))

@@ -52,6 +52,16 @@ Public Class ConectarTests
                    Assert.Equal("Odd", opened.ComboBox7.Text)
                    Assert.True(opened.CheckBox33.Checked)
                    Assert.Equal("3600", opened.TextBox13.Text)
+                   ' A cancelled dialog keeps what was typed since.
+                   opened.TextBox48.Text = "editado"
+                   Ui.CancelNextDialog = True
+                   Ui.Click(opened.Button21)
+                   Assert.Equal("editado", opened.TextBox48.Text)
+                   ' A file that another program holds cannot be read, and the user is told.
+                   Using held As New FileStream(file, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                       Ui.Click(opened.Button21)
+                   End Using
+                   Assert.StartsWith("No se pudo leer el archivo", Ui.Messages.Single())
                    opened.Close()
                End Sub)
         IO.File.Delete(file)

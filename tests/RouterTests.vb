@@ -50,7 +50,7 @@ Public Class RouterTests
         Using router As New RouterStandIn("wan_domain=secreto")
             Ui.Run(Sub()
                        Dim form = router.Connect("otra")
-                       ' Held here, so that the first connection stays open whenever the collector runs.
+                       ' Held here, so that the collector does not close the first connection before CONECTAR does.
                        Dim first = GetType(WindowsApp1.Form1).GetField("client", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
                        form.TextBox4.Text = "secreto"
                        Ui.Click(form.Button1)
@@ -107,7 +107,7 @@ Public Class RouterTests
 
     <Fact>
     Public Sub LeerWan()
-        Connected({"wan_proto=pppoe", "wan_ipaddr=10.1.1.2", "wan_dns=1.1.1.1 8.8.8.8 9.9.9.9", "KpOnlineMode=6", "ppp_restartppp=1",
+        Connected({"wan_proto=pppoe", "wan_ipaddr=10.1.1.2", "wan_dns=1.1.1.1 8.8.8.8 9.9.9.9", "KpOnlineMode=6", "KpOnlineIcmpDest=8.8.4.4", "ppp_restartppp=1",
                    "lan_stp=0", "fullswitch=1", "bkup_wan_proto=dhcp", "bkup_ppp_username=respaldo", "bkup_ppp_restartppp=0"},
                   Sub(form)
                       Read(form.Button17)
@@ -121,6 +121,16 @@ Public Class RouterTests
                       Assert.Equal(2, form.ComboBox12.SelectedIndex)
                       Assert.Equal("respaldo", form.TextBox27.Text)
                       Assert.True(form.RadioButton14.Checked)
+                      Assert.Equal("8.8.4.4", form.TextBox43.Text)
+                      ' A reply that comes in after its parse step leaves the field as it was.
+                      Ui.Messages.Clear()
+                      Ui.Click(form.Button17)
+                      Ui.PumpUntil(Function() form.ProgressBar2.Value = 18)
+                      form.Timer2.Enabled = False
+                      Ui.PumpUntil(Function() form.ProgressBar2.Value = 21)
+                      form.Timer2.Enabled = True
+                      Ui.WaitForMessage("Lectura terminada")
+                      Assert.Equal("8.8.4.4", form.TextBox43.Text)
                   End Sub)
     End Sub
 

@@ -3,12 +3,14 @@
 ''' <summary>
 ''' Runs every form of the test run on one thread and pumps its messages. It closes each message
 ''' box that the program shows, keeping its text, and accepts each file dialog with the file name
-''' that the test gave the dialog.
+''' that the test gave the dialog, or cancels it when asked to.
 ''' </summary>
 Public Module Ui
     Private host As Control
     Private ReadOnly shown As New List(Of String)
     Private dialogTicks As Integer
+    ''' <summary>When set, the next file dialog is cancelled instead of accepted.</summary>
+    Public CancelNextDialog As Boolean
 
     Private Sub Start()
         Dim ready As New ManualResetEvent(False)
@@ -134,7 +136,12 @@ Public Module Ui
                 dialogTicks += 1
                 If dialogTicks = 25 Then
                     dialogTicks = 0
-                    f.AcceptButton.PerformClick()
+                    If CancelNextDialog Then
+                        CancelNextDialog = False
+                        f.CancelButton.PerformClick()
+                    Else
+                        f.AcceptButton.PerformClick()
+                    End If
                 End If
             End If
         Next

@@ -122,6 +122,7 @@ Public Class Form1
             txtnumero.Text = res.ToString + 1
 
         Catch ex As Exception
+            conexion.Close()
             MessageBox.Show("Error : " + ex.Message + "", "Mensaje...", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub

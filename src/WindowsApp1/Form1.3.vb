@@ -242,7 +242,7 @@ Partial Public Class Form1
                 Dim textprimerob As String = TextBox5.Text.ToLower
                 'si ha encontrado
 
-                If startindexb < mivariable.Length Then
+                If startindexb <= mivariable.Length Then
 
                 Else
                     Dim endindexb As Int16 = 0

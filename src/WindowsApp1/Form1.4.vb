@@ -714,8 +714,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Reads the serial gateway settings. Odd steps send and also advance ProgressBar11, even steps
     ''' parse, 15 sends "nvram commit" and 16 ends the read. It uses the same key/prompt parsing as
-    ''' Timer10_Tick, but TextBox5 is never cleared here, so a repeated read in the same session
-    ''' finds the first, older reply for each key.
+    ''' Timer10_Tick. TextBox5 is not cleared here but by Button18 before each read, so a repeated
+    ''' read in the same session finds only its own reply for each key.
     ''' </summary>
     Private Sub Timer11_Tick(sender As Object, e As EventArgs) Handles Timer11.Tick
         c9 = c9 + 1
@@ -1243,7 +1243,8 @@ Partial Public Class Form1
             client = New TCPcontroller(TextBox1.Text, CInt(TextBox2.Text))
 
             ' The stream must exist before Timer2 starts, since Timer2_Tick reads from it on every
-            ' tick.
+            ' tick. The stream of an earlier CONECTAR is closed first, and its connection with it.
+            If flusso IsNot Nothing Then flusso.Close()
             flusso = client.client.GetStream
             Timer2.Start()
             ' Started after Timer2, so that on each shared tick Timer2 takes in the last reply

@@ -31,14 +31,14 @@ Partial Public Class Form1
     Friend WithEvents CheckBox34 As System.Windows.Forms.CheckBox
 
     Sub Leer_p(sender As Object, e As EventArgs) 'Funcion para leer z inventory
-        ' The read runs on whatever FileName holds once the dialog closes. A path that cannot be
-        ' opened throws inside the Try, and then no field changes.
-        OpenFileDialog1.ShowDialog()
+        ' The read runs only when a file is picked. A path that cannot be opened throws inside the
+        ' Try, and then no field changes.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim Casp, Badp, Mopp, Sshp, Satimep, DHCPp, Clientmodep, Lanportp, Temps, Prelistp, FeaturePageElection, LanStackElection, TxDisableElection, WirelessModeElection, NFDTIMElection, StackElection As String
         Dim Path As String = OpenFileDialog1.FileName
 
-        ' Any exception silently ends the load at that point. Fields set before it keep their new
-        ' values, and the rest keep their old ones.
+        ' Any exception ends the load at that point and is shown. Fields set before it keep their
+        ' new values, and the rest keep their old ones.
         Try
             ' Each ReadLines call opens the file again and reads from the top down to the wanted
             ' line. Mid is 1-based: start 19 with length 20 takes characters 19 to 38, skipping an
@@ -251,6 +251,7 @@ Partial Public Class Form1
             End If
             TextBox13.Text = Mid(File.ReadLines(Path)(78), 23, 20).Trim
         Catch ex As Exception
+            MessageBox.Show("No se pudo leer el archivo: " & ex.Message)
         End Try
     End Sub
 
