@@ -219,10 +219,13 @@ Public Class RouterTests
             Ui.Run(Sub()
                        Dim form = router.Connect()
                        Ui.Click(form.Button19)
+                       ' The router ends the session: the form's socket reads as closed, with nothing left to read.
+                       Dim connection = CType(GetType(WindowsApp1.Form1).GetField("client", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), WindowsApp1.TCPcontroller)
+                       Assert.True(connection.client.Client.Poll(5000000, Net.Sockets.SelectMode.SelectRead))
+                       Assert.Equal(0, connection.client.Available)
                        form.Close()
                    End Sub)
-            ' The stand-in serves one client at a time, so a new one is greeted only once the form's
-            ' connection is closed.
+            ' After the reboot the router greets a new client.
             Using client As New Net.Sockets.TcpClient("127.0.0.1", router.Port)
                 client.ReceiveTimeout = 5000
                 Dim greeting(6) As Byte
