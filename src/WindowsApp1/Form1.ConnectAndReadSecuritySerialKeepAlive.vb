@@ -1108,7 +1108,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Reads the schedule settings in six steps: 1 and 3 send, 2 and 4 parse, 5 sends "nvram
     ''' commit" and 6 ends the read. Progress goes 30, 60, 90, 100 and back to 0. As in
-    ''' Timer11_Tick, TextBox5 is not cleared, so older replies for the same key win.
+    ''' Timer11_Tick, TextBox5 is not cleared here but by Button24 before each read, so a repeated
+    ''' read finds only its own reply for each key.
     ''' </summary>
     Private Sub Timer15_Tick(sender As Object, e As EventArgs) Handles Timer15.Tick
         c13 = c13 + 1
