@@ -105,8 +105,8 @@ Public Class Form1
             consulta = New OleDbCommand("insert into AQL (ID, codigo, lote, documentacion, nivel, status)values(txtnumero, txtcodigo, txtlote, txtdocumentacion, txtnivel, txtstatus)", conexion)
             'en la insersion se pasan los parametros.-
             consulta.Parameters.AddWithValue("@ID", txtnumero.Text)
-            consulta.Parameters.AddWithValue("@lote", txtcodigo.Text)
-            consulta.Parameters.AddWithValue("@orden", txtlote.Text)
+            consulta.Parameters.AddWithValue("@codigo", txtcodigo.Text)
+            consulta.Parameters.AddWithValue("@lote", txtlote.Text)
             consulta.Parameters.AddWithValue("@documentacion", txtdocumentacion.Text)
             consulta.Parameters.AddWithValue("@nivel", txtnivel.Text)
             consulta.Parameters.AddWithValue("@status", txtstatus.Text)
