@@ -61,7 +61,7 @@ Public Class Form1
     End Sub
 
     Public Sub llenar_datagrid()
-        Dim da As New OleDbDataAdapter
+        Dim da As OleDbDataAdapter
         Dim ds As New DataSet
         Dim sql As String
         ' Newest records appear at the top of the grid.

@@ -122,9 +122,6 @@ End Class
 Public Class OleDbDataAdapter
     Private ReadOnly command As OleDbCommand
 
-    Public Sub New()
-    End Sub
-
     Public Sub New(selectCommandText As String, selectConnection As OleDbConnection)
         command = New OleDbCommand(selectCommandText, selectConnection)
     End Sub
